@@ -1,0 +1,2 @@
+Partial Class consola_de_dispositivos
+End Class

@@ -1,0 +1,54 @@
+Partial Class dispositivo
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ScrollAbajoEntradaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ScrollArriToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ScrollLetrasLleganToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ScrollLetrasSalenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ScrollFilasEntranToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ScrollFilasSalenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ScrollColumnasEntranToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ScrollColumnasSalenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViruelaEntraToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViruelaSaleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MensajeFijoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents EditarToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TextoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TiempoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RepeticionesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EliminarToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Tab_Historia As System.Windows.Forms.TabPage
+    Friend WithEvents DataGridView2 As System.Windows.Forms.DataGridView
+    Friend WithEvents bt_cargar As TelvoRa.VSBoton1
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents bt_copiar As TelvoRa.VSBoton1
+    Friend WithEvents Tab_Grafico As System.Windows.Forms.TabPage
+    Friend WithEvents Chart1 As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents Tab_Grafico2 As System.Windows.Forms.TabPage
+    Friend WithEvents Chart2 As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents CheckBox4 As System.Windows.Forms.CheckBox
+    Friend WithEvents valor_multiplicador As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ContextMenuStrip3 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents GuardarImagenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuStrip4 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents GuardarImagenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Registro As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Hora As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents id_turno As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Valor As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Acumulado As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Tiempo_Perdido As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FuncionesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ValorActualToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ValorAcumuladoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FechaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HoraToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TurnoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class
