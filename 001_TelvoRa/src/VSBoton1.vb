@@ -9,6 +9,10 @@ Public Class VSBoton1
         Normal
         Sobre
         Click
+        Activo = Click
+        Inactivo = Normal
+        Liberado = Normal
+        apagado = Normal
     End Enum
 
     ''' <summary>
@@ -18,6 +22,8 @@ Public Class VSBoton1
     Enum Modo
         Normal
         Bloqueo
+        Temporizador = Normal
+        Interruptor = Bloqueo
     End Enum
     Private sf As New StringFormat
     Private EstadoBoton As Estado = Estado.Normal
