@@ -103,8 +103,8 @@ Public Class acceso_usuario
                 Dispose()
             Else
                 Dim newregistro As New registro
-                Dispose()
                 newregistro.ShowDialog()
+                Dispose()
             End If
         Catch ex As Exception
             MsgBox(ex.Message + ex.StackTrace, MsgBoxStyle.Critical, "Error")
@@ -165,7 +165,7 @@ Public Class acceso_usuario
             Dim i As Integer
             For i = 0 To My.Computer.FileSystem.Drives.Count - 1
                 If My.Computer.FileSystem.Drives.Item(i).DriveType = IO.DriveType.Fixed Then
-                    StDiscoEstado = Replace(My.Computer.FileSystem.Drives.Item(i).RootDirectory.Name, ":\", "")
+                    StDiscoEstado = Strings.Replace(My.Computer.FileSystem.Drives.Item(i).RootDirectory.Name, ":\", "")
                     StDiscoDur = Strings.Left(GetVolumeSerial(StDiscoEstado), 5)
                     StEspacioDur = Strings.Right(My.Computer.FileSystem.Drives.Item(i).TotalSize, 5)
                     StIdenDur = Strings.Right(GetVolumeSerial(StDiscoEstado), 5)
