@@ -100,11 +100,11 @@ Public Class acceso_usuario
             StID5 = Strings.Left(CStr(CInt(StID2) + CInt(StID3)), 5)
 
             If myLoan.StCodigoRegistro = Solver(StID1, StID2, StID3, StID4, StID5) Then
-                Dispose()
+                Close()
             Else
                 Dim newregistro As New registro
                 newregistro.ShowDialog()
-                Dispose()
+                Close()
             End If
         Catch ex As Exception
             MsgBox(ex.Message + ex.StackTrace, MsgBoxStyle.Critical, "Error")

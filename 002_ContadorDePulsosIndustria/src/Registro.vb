@@ -155,7 +155,7 @@ Public Class registro
                 Dim binWriteFileFormatter As BinaryFormatter = New BinaryFormatter()
                 binWriteFileFormatter.Serialize(stWriteFileStream, myLoan)
                 stWriteFileStream.Close()
-                Me.Dispose()
+                Me.Close()
             Else
                 MsgBox("Lo siento pero el registro es incorrecto. Vuelva a intentarlo nuevamente.", MsgBoxStyle.Critical, "Clave incorrecta")
                 Application.Exit()

@@ -164,8 +164,8 @@ Partial Public Class dispositivo
             End If
 
             texto_actual = Reemplazar_Datos(lv.Items(idx_actual).Text)
-            ' ImageIndex is -1 when an item has no image, which gives effect 0.
-            efecto_actual = lv.Items(idx_actual).ImageIndex + 1 ' es el índice del efecto de entrada
+            ' The effect is the one stored for the message; its icon follows no formula.
+            efecto_actual = CType(MdiParent, principal).DS.Tables("mensajes").Rows.Find(lv.Items(idx_actual).Tag)("efecto") ' es el índice del efecto de entrada
             tiempo_actual = CInt(lv.Items(idx_actual).SubItems(1).Text)
             repeticiones_actual = CInt(lv.Items(idx_actual).SubItems(2).Text)
 

@@ -187,8 +187,8 @@ Partial Public Class dispositivo
                     ' values written to the row.
                     .SubItems.Add(1)
                     .SubItems.Add(10)
-                    ' The icon index is always the effect number minus one. Back In is effect 18
-                    ' and uses image 17, and Appear is effect 1 and uses image 0.
+                    ' Back In is effect 18 and uses image 17, and Appear is effect 1 and uses
+                    ' image 0.
                     .ImageIndex = 17 'Back In
                 End With
                 ListView2.Items.Add(NuevoItem)

@@ -186,7 +186,7 @@ Public Class principal
                         .Text = row(k)("texto")
                         .SubItems.Add(row(k)("tiempo"))
                         .SubItems.Add(row(k)("repeticiones"))
-                        .ImageIndex = row(k)("efecto") - 1
+                        .ImageIndex = New Integer() {0, 14, 1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 15, 16, 17}(row(k)("efecto") - 1)
                     End With
 
                     frm.ListView2.Items.Add(ist)
