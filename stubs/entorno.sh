@@ -2,8 +2,8 @@
 # stand-ins of stubs/ (kernel32's GetVolumeInformation, the modem lines of a pty) and sets what
 # the program needs under Mono. The folder Tormetor/Contador is made as an installer would.
 raiz=$(cd "$(dirname "${BASH_SOURCE[0]}")/.." && pwd)
-if ! command -v mono >/dev/null || ! command -v socat >/dev/null || ! command -v xvfb-run >/dev/null || ! command -v gcc >/dev/null; then
-    apt-get update -qq && DEBIAN_FRONTEND=noninteractive apt-get install -y -qq mono-complete xvfb xauth socat gcc python3 >/dev/null
+if ! command -v mono >/dev/null || ! command -v socat >/dev/null || ! command -v xvfb-run >/dev/null || ! command -v gcc >/dev/null || ! command -v xdotool >/dev/null; then
+    apt-get update -qq && DEBIAN_FRONTEND=noninteractive apt-get install -y -qq mono-complete xvfb xauth socat gcc python3 xdotool >/dev/null
 fi
 mkdir -p "$raiz/stubs/bin" "$HOME/Tormetor/Contador"
 gcc -shared -fPIC -O2 -o "$raiz/stubs/bin/libkernel32.so" "$raiz/stubs/kernel32/kernel32.c"

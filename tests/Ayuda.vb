@@ -25,7 +25,9 @@ Friend Module Ayuda
                                   Reloj = New System.Windows.Forms.Timer With {.Interval = 150}
                                   AddHandler Reloj.Tick, AddressOf Reloj_Tick
                                   Listo.Set()
-                                  Application.Run()
+                                  Do
+                                      Application.Run() ' again after a test's Application.Exit
+                                  Loop
                               End Sub)
             Hilo.SetApartmentState(ApartmentState.STA)
             Hilo.IsBackground = True
@@ -78,7 +80,13 @@ Friend Module Ayuda
         If Pendientes.Count = 0 Then Reloj.Stop() : Exit Sub
         For Each f As Form In Application.OpenForms
             If f.Modal AndAlso f.Visible Then
-                Pendientes.Dequeue()(f)
+                ' Given after the tick, so that the timer goes on in a dialog that the answer opens.
+                Dim Respuesta = Pendientes.Dequeue()
+                Reloj.Stop()
+                Enlace.BeginInvoke(New MethodInvoker(Sub()
+                                                         Reloj.Start()
+                                                         Respuesta(f)
+                                                     End Sub))
                 Exit For
             End If
         Next
@@ -136,6 +144,11 @@ Friend Module Ayuda
     Function Llamar(ByVal Objeto As Object, ByVal Nombre As String, ByVal ParamArray Argumentos() As Object) As Object
         Return Objeto.GetType().GetMethod(Nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(Objeto, Argumentos)
     End Function
+
+    ''' <summary>Raises a control's event as Windows Forms does, through its On... method.</summary>
+    Sub Evento(ByVal c As Control, ByVal Metodo As String, ByVal Argumentos As EventArgs)
+        GetType(Control).GetMethod(Metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {Argumentos})
+    End Sub
 
     Function Valor(ByVal Objeto As Object, ByVal Nombre As String) As Object
         Return Objeto.GetType().GetField(Nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Objeto)
