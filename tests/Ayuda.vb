@@ -64,6 +64,14 @@ Friend Module Ayuda
                   End Sub)
     End Sub
 
+    ''' <summary>The next dialog is accepted, and its title kept in Titulos.</summary>
+    Sub Aceptar(ByVal Titulos As List(Of String))
+        Responder(Sub(f)
+                      Titulos.Add(f.Text)
+                      CType(f.AcceptButton, Button).PerformClick()
+                  End Sub)
+    End Sub
+
     Private Function Campo(ByVal c As Control) As Control
         For Each k As Control In c.Controls
             If TypeOf k Is TextBox Then Return k
@@ -143,6 +151,50 @@ Friend Module Ayuda
     ''' <summary>Calls a private member of the program.</summary>
     Function Llamar(ByVal Objeto As Object, ByVal Nombre As String, ByVal ParamArray Argumentos() As Object) As Object
         Return Objeto.GetType().GetMethod(Nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(Objeto, Argumentos)
+    End Function
+
+    ''' <summary>Brings a tab of the device window forward, as a user does before using its list.</summary>
+    Sub Mostrar(ByVal Pestaña As TabPage)
+        CType(Pestaña.Parent, TabControl).SelectedTab = Pestaña
+        For Each c As Control In Pestaña.Controls
+            Dim Ventana As IntPtr = c.Handle
+        Next
+        Pausa(0.2)
+    End Sub
+
+    ''' <summary>A click as a user gives it: the button's own mouse handling, then its Click.</summary>
+    Sub Pulsar(ByVal Boton As Button)
+        Evento(Boton, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Evento(Boton, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Boton.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' A console file of one device with the values that Nuevo gives, changed by Cambios
+    ''' (column, value); its path.
+    ''' </summary>
+    Function Consola(ByVal Nombre As String, ByVal ParamArray Cambios()() As Object) As String
+        Dim ds As New DataSet
+        ds.ReadXmlSchema(GetType(principal).Assembly.GetManifestResourceStream("ContadorDePulsosIndustria.consola_de_dispositivos.xsd"))
+        Dim Fila = ds.Tables("dispositivos").NewRow()
+        Fila("Nombre") = Nombre : Fila("PuertoComDispositivo") = "COM1" : Fila("PuertoComLetrero") = "COM2"
+        For Each c In Cambios
+            Fila(CStr(c(0))) = c(1)
+        Next
+        ds.Tables("dispositivos").Rows.Add(Fila)
+        Dim Mensaje = ds.Tables("mensajes").NewRow()
+        Mensaje("texto") = "Hola" : Mensaje("efecto") = 1 : Mensaje("tiempo") = 1 : Mensaje("repeticiones") = 1 : Mensaje("id_dispositivo") = Fila("id_dispositivo")
+        ds.Tables("mensajes").Rows.Add(Mensaje)
+        Dim Archivo = IO.Path.Combine(IO.Path.GetTempPath(), NombreUnico("consola") & ".vscp")
+        ds.WriteXml(Archivo, XmlWriteMode.WriteSchema)
+        Return Archivo
+    End Function
+
+    ''' <summary>Archivo > Abrir of that file; its device windows.</summary>
+    Function Abrir(ByVal p As principal, ByVal Archivo As String) As dispositivo()
+        Contestar(Archivo)
+        p.AbrirToolStripMenuItem.PerformClick()
+        Return p.Pestañas1.Ventanas().Cast(Of dispositivo).ToArray()
     End Function
 
     ''' <summary>Raises a control's event as Windows Forms does, through its On... method.</summary>

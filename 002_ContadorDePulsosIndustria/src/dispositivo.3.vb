@@ -209,7 +209,7 @@ Partial Public Class dispositivo
 
         Do While continuar2
             If Now > turno_termina Then
-                ListView1.Invoke(New delegado_encontrar_turno(AddressOf encontrar_turno), ListView1)
+                Me.Invoke(New delegado_encontrar_turno(AddressOf encontrar_turno), ListView1)
             End If
         Loop
     End Sub

@@ -107,9 +107,10 @@ Partial Public Class dispositivo
                     SerialPort2.Read(Data, 0, 5) 'Leemos el puerto y guardamos el valor obtenido en el arreglo auxiliar
                 End If
                 If Data(0) = 85 Then 'Si recibe la señal de C-OK
-                    If ListView2.InvokeRequired Then
-                        ' cambiar_orden reads ListView2, so it runs on the UI thread.
-                        ListView2.Invoke(New delegado_cambiar_orden(AddressOf cambiar_orden), New Object() {ListView2})
+                    If Me.InvokeRequired Then
+                        ' cambiar_orden reads ListView2, so it runs on the UI thread, reached through
+                        ' the form, since the list has no handle until its tab is shown.
+                        Me.Invoke(New delegado_cambiar_orden(AddressOf cambiar_orden), New Object() {ListView2})
                     End If
                     Dim Data1() As Byte 'Arreglo auxiliar
                     'Actualizamos el comando que se envio hace un momento ya que se duplico el comparador
