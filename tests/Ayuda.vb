@@ -199,7 +199,7 @@ Friend Module Ayuda
 
     ''' <summary>Raises a control's event as Windows Forms does, through its On... method.</summary>
     Sub Evento(ByVal c As Control, ByVal Metodo As String, ByVal Argumentos As EventArgs)
-        GetType(Control).GetMethod(Metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {Argumentos})
+        c.GetType().GetMethod(Metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {Argumentos})
     End Sub
 
     Function Valor(ByVal Objeto As Object, ByVal Nombre As String) As Object
