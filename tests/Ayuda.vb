@@ -185,7 +185,7 @@ Friend Module Ayuda
         Dim Mensaje = ds.Tables("mensajes").NewRow()
         Mensaje("texto") = "Hola" : Mensaje("efecto") = 1 : Mensaje("tiempo") = 1 : Mensaje("repeticiones") = 1 : Mensaje("id_dispositivo") = Fila("id_dispositivo")
         ds.Tables("mensajes").Rows.Add(Mensaje)
-        Dim Archivo = IO.Path.Combine(IO.Path.GetTempPath(), NombreUnico("consola") & ".vscp")
+        Dim Archivo = IO.Path.Combine(IO.Path.GetTempPath(), NombreUnico("consola").Replace(" ", "_") & ".vscp")
         ds.WriteXml(Archivo, XmlWriteMode.WriteSchema)
         Return Archivo
     End Function

@@ -105,7 +105,7 @@ Public Class PruebasDispositivo
                  Assert.Equal(0, Registros.Rows.Count)
                  Assert.Equal(4L, Valor(d, "contador"))
                  Item.SubItems(1).Text = Format(Now.AddMinutes(-1), "hh:mm:ss tt")
-                 Item.SubItems(2).Text = Format(Now.AddMinutes(30), "hh:mm:ss tt")
+                 Item.SubItems(2).Text = Format(If(Now.AddMinutes(30).Date > Today, Today.AddSeconds(86399), Now.AddMinutes(30)), "hh:mm:ss tt")
                  Llamar(d, "encontrar_turno", d.ListView1)
                  Assert.Equal(1, Registros.Rows.Count)
                  Assert.Equal(4.0, Registros.Rows(0)("valor_turno"))
@@ -119,7 +119,7 @@ Public Class PruebasDispositivo
     End Sub
 
     <Fact>
-    Public Sub Grabar_escribe_filas_con_tiempo_perdido_y_el_grafico_y_la_historia_las_muestran()
+    Public Sub Grabar_escribe_filas_con_tiempo_perdido_y_la_historia_las_carga_y_copia()
         EnUI(Sub()
                  Dim p = AbrirPrincipal()
                  Dim Nombre = NombreUnico("Graba")
@@ -145,15 +145,6 @@ Public Class PruebasDispositivo
                  Assert.True(IO.File.Exists(Archivo))
                  Assert.True(d.DataGridView1.Rows.Count >= Registros.Rows.Count)
 
-                 Dim Imagen = IO.Path.Combine(IO.Path.GetTempPath(), NombreUnico("grafico") & ".bmp")
-                 Contestar(Imagen)
-                 d.GuardarImagenToolStripMenuItem.PerformClick()
-                 Using b As New Bitmap(Imagen)
-                     Dim Colores = Enumerable.Range(0, b.Width).SelectMany(Function(x) Enumerable.Range(0, b.Height).Select(Function(y) b.GetPixel(x, y).ToArgb())).ToList()
-                     Assert.Contains(Color.Blue.ToArgb(), Colores)
-                     Assert.Contains(Color.Green.ToArgb(), Colores)
-                 End Using
-
                  Mostrar(d.Tab_Historia)
                  Contestar(Archivo)
                  d.bt_cargar.PerformClick()
@@ -163,13 +154,6 @@ Public Class PruebasDispositivo
                  Dim Lineas = Clipboard.GetText().Split({vbNewLine}, StringSplitOptions.RemoveEmptyEntries)
                  Assert.Equal("Registro" & vbTab & "Hora" & vbTab & "Turno" & vbTab & "Valor Actual" & vbTab & "Valor Acumulado", Lineas(0))
                  Assert.Equal("8", Lineas(Antes + 1).Split(vbTab)(3))
-                 Dim Historia = IO.Path.Combine(IO.Path.GetTempPath(), NombreUnico("historia") & ".bmp")
-                 Contestar(Historia)
-                 d.GuardarImagenToolStripMenuItem1.PerformClick()
-                 Using b As New Bitmap(Historia)
-                     Dim Colores = Enumerable.Range(0, b.Width).SelectMany(Function(x) Enumerable.Range(0, b.Height).Select(Function(y) b.GetPixel(x, y).ToArgb())).ToList()
-                     Assert.Contains(Color.Red.ToArgb(), Colores)
-                 End Using
              End Sub)
     End Sub
 

@@ -70,7 +70,7 @@ Public Class PruebasPrincipal
     <Fact>
     Public Sub Abrir_un_vscp_da_una_ventana_por_dispositivo_con_sus_datos()
         EnUI(Sub()
-                 Dim Archivo = IO.Path.Combine(IO.Path.GetTempPath(), NombreUnico("consola") & ".vscp")
+                 Dim Archivo = IO.Path.Combine(IO.Path.GetTempPath(), NombreUnico("consola").Replace(" ", "_") & ".vscp")
                  Dim Uno = NombreUnico("Uno"), Dos = NombreUnico("Dos")
                  IO.File.WriteAllText(Archivo, "<consola_de_dispositivos>" &
                      "<dispositivos><id_dispositivo>1</id_dispositivo><Nombre>" & Uno & "</Nombre><PuertoComDispositivo>COM5</PuertoComDispositivo><PuertoComLetrero>COM6</PuertoComLetrero><ValorActual>7</ValorActual><ValorAcumulado>9</ValorAcumulado><AutoConteo>false</AutoConteo><AutoMensajes>false</AutoMensajes><AutoGrabar>false</AutoGrabar><Tiempo>30</Tiempo><AutoCeros>false</AutoCeros></dispositivos>" &
@@ -104,7 +104,7 @@ Public Class PruebasPrincipal
     <Fact>
     Public Sub Guardar_y_abrir_de_nuevo_da_los_mismos_dispositivos_turnos_y_mensajes()
         EnUI(Sub()
-                 Dim Archivo = IO.Path.Combine(IO.Path.GetTempPath(), NombreUnico("vuelta") & ".vscp")
+                 Dim Archivo = IO.Path.Combine(IO.Path.GetTempPath(), NombreUnico("vuelta").Replace(" ", "_") & ".vscp")
                  Dim p = AbrirPrincipal()
                  Dim Nombre = NombreUnico("Linea")
                  Dim d = Nuevo(p, Nombre)
