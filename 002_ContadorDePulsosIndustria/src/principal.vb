@@ -265,7 +265,7 @@ Public Class principal
 
     Private Sub Pintar_Menu(ByVal MI As ToolStripItemCollection)
         Dim elemento As ToolStripMenuItem
-        For Each elemento In MI
+        For Each elemento In MI.OfType(Of ToolStripMenuItem)()
             AddHandler elemento.Paint, AddressOf Pintar_ToolStripMenuItem_Paint
             If elemento.HasDropDownItems Then Pintar_Menu(elemento.DropDownItems)
         Next
