@@ -145,6 +145,16 @@ Public Class PruebasDispositivo
                  Assert.True(IO.File.Exists(Archivo))
                  Assert.True(d.DataGridView1.Rows.Count >= Registros.Rows.Count)
 
+                 Dim Imagen = IO.Path.Combine(IO.Path.GetTempPath(), NombreUnico("grafico").Replace(" ", "_") & ".bmp")
+                 Contestar(Imagen)
+                 d.GuardarImagenToolStripMenuItem.PerformClick()
+                 Assert.True(Esperar(Function() IO.File.Exists(Imagen), 5), Imagen)
+                 Using b As New Bitmap(Imagen)
+                     Dim Colores = Enumerable.Range(0, b.Width).SelectMany(Function(x) Enumerable.Range(0, b.Height).Select(Function(y) b.GetPixel(x, y).ToArgb())).ToList()
+                     Assert.Contains(Color.Blue.ToArgb(), Colores)
+                     Assert.Contains(Color.Green.ToArgb(), Colores)
+                 End Using
+
                  Mostrar(d.Tab_Historia)
                  Contestar(Archivo)
                  d.bt_cargar.PerformClick()

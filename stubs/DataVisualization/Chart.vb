@@ -129,16 +129,17 @@ Namespace Charting
         End Function
 
         ''' <summary>
-        ''' Each series as (x, y) points of its rows, rows with an empty value left out.
+        ''' Each series as (x, y) pairs of its rows, rows with an empty value left out; Double, since
+        ''' dates as OLE numbers lose their seconds in a Single.
         ''' </summary>
-        Private Function Puntos(ByVal s As Series) As List(Of PointF)
-            Dim Lista As New List(Of PointF)
+        Private Function Puntos(ByVal s As Series) As List(Of Tuple(Of Double, Double))
+            Dim Lista As New List(Of Tuple(Of Double, Double))
             Dim t As DataTable = Tabla(s)
             If t Is Nothing Then Return Lista
             For Each Fila As DataRow In t.Rows
                 If Fila.RowState = DataRowState.Deleted Then Continue For
                 If IsDBNull(Fila(s.XValueMember)) OrElse IsDBNull(Fila(s.YValueMembers)) Then Continue For
-                Lista.Add(New PointF(Numero(Fila(s.XValueMember)), Numero(Fila(s.YValueMembers))))
+                Lista.Add(Tuple.Create(Numero(Fila(s.XValueMember)), Numero(Fila(s.YValueMembers))))
             Next
             Return Lista
         End Function
@@ -148,15 +149,15 @@ Namespace Charting
             g.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
             Dim Area As New Rectangle(70, 10, Me.Width - 90, Me.Height - 80)
             If Area.Width < 10 OrElse Area.Height < 10 Then Exit Sub
-            Dim Todos As New List(Of List(Of PointF))
+            Dim Todos As New List(Of List(Of Tuple(Of Double, Double)))
             Dim xMin As Double = Double.MaxValue, xMax As Double = Double.MinValue
             Dim yMin As Double = 0, yMax As Double = 1
             For Each s As Series In Series
-                Dim p As List(Of PointF) = Puntos(s)
+                Dim p As List(Of Tuple(Of Double, Double)) = Puntos(s)
                 Todos.Add(p)
-                For Each Punto As PointF In p
-                    xMin = Math.Min(xMin, Punto.X) : xMax = Math.Max(xMax, Punto.X)
-                    yMin = Math.Min(yMin, Punto.Y) : yMax = Math.Max(yMax, Punto.Y)
+                For Each Punto In p
+                    xMin = Math.Min(xMin, Punto.Item1) : xMax = Math.Max(xMax, Punto.Item1)
+                    yMin = Math.Min(yMin, Punto.Item2) : yMax = Math.Max(yMax, Punto.Item2)
                 Next
             Next
             If xMin > xMax Then xMin = 0 : xMax = 1
@@ -179,8 +180,8 @@ Namespace Charting
             For i As Integer = 0 To Series.Count - 1
                 Dim Tinta As New Pen(If(PaletteCustomColors IsNot Nothing AndAlso i < PaletteCustomColors.Length, PaletteCustomColors(i), Color.Black), 2)
                 Dim Linea As New List(Of PointF)
-                For Each Punto As PointF In Todos(i)
-                    Linea.Add(New PointF(Area.Left + CSng((Punto.X - xMin) / (xMax - xMin) * Area.Width), Area.Bottom - CSng((Punto.Y - yMin) / (yMax - yMin) * Area.Height)))
+                For Each Punto In Todos(i)
+                    Linea.Add(New PointF(Area.Left + CSng((Punto.Item1 - xMin) / (xMax - xMin) * Area.Width), Area.Bottom - CSng((Punto.Item2 - yMin) / (yMax - yMin) * Area.Height)))
                 Next
                 If Linea.Count > 1 Then g.DrawLines(Tinta, Linea.ToArray())
                 If Linea.Count = 1 Then g.FillEllipse(New SolidBrush(Tinta.Color), Linea(0).X - 2, Linea(0).Y - 2, 4, 4)
