@@ -57,8 +57,7 @@ Public Class PruebasPrincipal
                  Assert.Equal({a, b}, p.Pestañas1.Ventanas().ToArray())
                  Assert.Same(b, p.ActiveMdiChild)
                  Dim Ancho = Math.Min(160, p.Pestañas1.Width \ 2)
-                 Dim Clic = GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                 Clic.Invoke(p.Pestañas1, {New MouseEventArgs(MouseButtons.Left, 1, Ancho \ 2, 5, 0)})
+                 Evento(p.Pestañas1, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, Ancho \ 2, 5, 0))
                  Esperar(Function() p.ActiveMdiChild Is a, 3)
                  Assert.Same(a, p.ActiveMdiChild)
                  a.Close()
@@ -156,7 +155,7 @@ Public Class PruebasPrincipal
                  Dim b As New VSBoton1 With {.ModoClick = VSBoton1.Modo.Interruptor}
                  Dim m As New VSBoton1 With {.ModoClick = VSBoton1.Modo.Temporizador}
                  f.Controls.Add(b) : f.Controls.Add(m) : f.Show()
-                 Dim Raton = Sub(Boton As VSBoton1, Nombre As String) GetType(Control).GetMethod(Nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Boton, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                 Dim Raton = Sub(Boton As VSBoton1, Nombre As String) Evento(Boton, Nombre, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
                  Raton(b, "OnMouseDown") : Raton(b, "OnMouseUp")
                  Assert.Equal(VSBoton1.Estado.Activo, b.EstadoActual)
                  Raton(b, "OnMouseDown") : Raton(b, "OnMouseUp")
