@@ -139,6 +139,10 @@ Partial Public Class dispositivo
         bt.Text = StTexto
         bt.EstadoActual = TelvoRa.VSBoton1.Estado.Liberado
         bt.Refresh()
+        ' The stop only clears continuar3, so the menus unlock here, once the worker has ended.
+        If bt_conectar.Text = "Conectar" And bt_enviar.Text = "Enviar Mensajes" And bt_grabar.Text = "Grabar" Then
+            Call DesbloquearMenus()
+        End If
     End Sub
     Private Sub escribir_estado(ByVal st As StatusStrip, ByVal i As Integer, ByVal StMensaje As String)
         Try

@@ -1,11 +1,14 @@
 /* Stand-in for the modem lines of a serial port: loaded with LD_PRELOAD, it lets the modem-line
  * ioctls (TIOCMGET, TIOCMSET, TIOCMBIS, TIOCMBIC) succeed on a pseudo-terminal, which has no
- * such lines, so that Mono's SerialPort can open the ptys that stand for COM1 and COM2. */
+ * such lines, so that Mono's SerialPort can open the ptys that stand for COM1 and COM2.
+ * A Windows serial write returns once its bytes are sent, so DiscardOutBuffer after it loses
+ * nothing; a pty keeps them until the other end reads, so the output flush is left out here. */
 #define _GNU_SOURCE
 #include <dlfcn.h>
 #include <errno.h>
 #include <stdarg.h>
 #include <sys/ioctl.h>
+#include <termios.h>
 
 int ioctl(int fd, unsigned long request, ...)
 {
@@ -24,4 +27,11 @@ int ioctl(int fd, unsigned long request, ...)
         return 0;
     }
     return result;
+}
+
+int tcflush(int fd, int queue)
+{
+    static int (*real_tcflush)(int, int);
+    if (!real_tcflush) real_tcflush = (int (*)(int, int))dlsym(RTLD_NEXT, "tcflush");
+    return queue == TCOFLUSH ? 0 : real_tcflush(fd, queue);
 }
