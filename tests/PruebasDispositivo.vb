@@ -148,12 +148,15 @@ Public Class PruebasDispositivo
                  Dim Imagen = IO.Path.Combine(IO.Path.GetTempPath(), NombreUnico("grafico").Replace(" ", "_") & ".bmp")
                  Contestar(Imagen)
                  d.GuardarImagenToolStripMenuItem.PerformClick()
-                 Assert.True(Esperar(Function() IO.File.Exists(Imagen), 5), Imagen)
-                 Using b As New Bitmap(Imagen)
-                     Dim Colores = Enumerable.Range(0, b.Width).SelectMany(Function(x) Enumerable.Range(0, b.Height).Select(Function(y) b.GetPixel(x, y).ToArgb())).ToList()
-                     Assert.Contains(Color.Blue.ToArgb(), Colores)
-                     Assert.Contains(Color.Green.ToArgb(), Colores)
-                 End Using
+                 Dim Series = Sub(Bmp As String, Primera As Color, Segunda As Color)
+                                  Assert.True(Esperar(Function() IO.File.Exists(Bmp), 5), Bmp)
+                                  Using b As New Bitmap(Bmp)
+                                      Dim Colores = Enumerable.Range(0, b.Width).SelectMany(Function(x) Enumerable.Range(0, b.Height).Select(Function(y) b.GetPixel(x, y).ToArgb())).ToList()
+                                      Assert.True(Colores.LongCount(Function(c) c = Primera.ToArgb()) > 200) ' more than the legend's square
+                                      Assert.True(Colores.LongCount(Function(c) c = Segunda.ToArgb()) > 200)
+                                  End Using
+                              End Sub
+                 Series(Imagen, Color.Blue, Color.Green)
 
                  Mostrar(d.Tab_Historia)
                  Contestar(Archivo)
@@ -164,6 +167,11 @@ Public Class PruebasDispositivo
                  Dim Lineas = Clipboard.GetText().Split({vbNewLine}, StringSplitOptions.RemoveEmptyEntries)
                  Assert.Equal("Registro" & vbTab & "Hora" & vbTab & "Turno" & vbTab & "Valor Actual" & vbTab & "Valor Acumulado", Lineas(0))
                  Assert.Equal("8", Lineas(Antes + 1).Split(vbTab)(3))
+                 Mostrar(d.Tab_Grafico2)
+                 Dim Historia = Imagen.Replace(".bmp", "_historia.bmp")
+                 Contestar(Historia)
+                 d.GuardarImagenToolStripMenuItem1.PerformClick()
+                 Series(Historia, Color.Red, Color.Purple)
              End Sub)
     End Sub
 
