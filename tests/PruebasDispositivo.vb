@@ -93,6 +93,25 @@ Public Class PruebasDispositivo
     End Sub
 
     <Fact>
+    Public Sub Encontrar_turno2_sin_turnos_toma_el_dia_y_con_turnos_el_que_contiene_la_hora()
+        EnUI(Sub()
+                 Dim p = AbrirPrincipal()
+                 Dim d = Nuevo(p, NombreUnico("Reglas"))
+                 Llamar(d, "Encontrar_Turno2")
+                 Assert.Equal({1, Today, Today.AddSeconds(86399)}, {Valor(d, "turno_actual"), Valor(d, "turno_inicia"), Valor(d, "turno_termina")})
+                 Dim Fuera = If(Now.Hour < 12, {"12:00:00 p. m.", "11:59:59 p. m."}, {"12:00:00 a. m.", "11:59:59 a. m."})
+                 For Each t In {Fuera, ({"11:00:00 p. m.", "11:30:00 p. m."}), ({"12:00:00 a. m.", "11:59:59 p. m."})}
+                     Dim Item = d.ListView1.Items.Add(CStr(d.ListView1.Items.Count + 1))
+                     Item.SubItems.Add(t(0)) : Item.SubItems.Add(t(1))
+                 Next
+                 d.ListView1.Items(1).SubItems(2).Text = "06:00:00 a. m." ' across midnight: today's bounds never hold it
+                 Llamar(d, "Encontrar_Turno2")
+                 Assert.Equal(3, Valor(d, "turno_actual"))
+                 Assert.Equal({Color.White, Color.White, Color.Orange}, d.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.BackColor))
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub El_cambio_de_turno_escribe_la_fila_de_cierre_y_pone_el_turno_en_cero()
         EnUI(Sub()
                  Dim p = AbrirPrincipal()
