@@ -180,12 +180,16 @@ Public Class PruebasDispositivo
                  Mostrar(d.Tab_Historia)
                  Contestar(Archivo)
                  d.bt_cargar.PerformClick()
+                 Pausa(0.5) ' the grid paints its rows, as a user sees them
                  Assert.Equal(Registros.Rows.Count, CType(Valor(d, "DSH"), DataSet).Tables("registro").Rows.Count)
-                 Assert.True(d.DataGridView2.Rows.Count >= Registros.Rows.Count)
+                 Assert.Equal(5, d.DataGridView2.Columns.Count)
                  d.bt_copiar.PerformClick()
                  Dim Lineas = Clipboard.GetText().Split({vbNewLine}, StringSplitOptions.RemoveEmptyEntries)
                  Assert.Equal("Registro" & vbTab & "Hora" & vbTab & "Turno" & vbTab & "Valor Actual" & vbTab & "Valor Acumulado", Lineas(0))
-                 Assert.Equal("8", Lineas(Antes + 1).Split(vbTab)(3))
+                 For k = 0 To Registros.Rows.Count - 1
+                     Assert.Equal(Registros.Rows(k)("valor_turno"), d.DataGridView2.Rows(k).Cells("DataGridViewTextBoxColumn4").Value)
+                     Assert.Equal(CStr(Registros.Rows(k)("valor_turno")), Lineas(k + 1).Split(vbTab)(3))
+                 Next
                  Mostrar(d.Tab_Grafico2)
                  Dim Historia = Imagen.Replace(".bmp", "_historia.bmp")
                  Contestar(Historia)

@@ -380,6 +380,8 @@ Partial Public Class dispositivo
                 ' DateTime X axis would have no dates.
                 DSH.ReadXmlSchema(Input)
                 DSH.ReadXml(Dv.FileName)
+                ' The grid shows its five designer columns; the table's tiempo_perdido gets none.
+                DataGridView2.AutoGenerateColumns = False
                 DataGridView2.DataSource = DSH
                 DataGridView2.DataMember = "registro"
                 Chart2.DataSource = DSH
