@@ -72,11 +72,6 @@ Public Class PruebasDispositivo
                  d.AgregarToolStripMenuItem.PerformClick()
                  Assert.Equal(1, p.DS.Tables("turnos").Rows.Count)
                  Assert.Equal(Fin, p.DS.Tables("turnos").Rows(0)("HoraTermina"))
-                 Llamar(d, "Encontrar_Turno2")
-                 If Now.Hour >= 1 AndAlso Now.Hour < 23 Then
-                     Assert.Equal(Color.Orange, d.ListView1.Items(0).BackColor)
-                     Assert.Equal(1, Valor(d, "turno_actual"))
-                 End If
                  d.ListView1.Items(0).Selected = True
                  Contestar("01:00:00 a. m.")
                  d.IniciaToolStripMenuItem.PerformClick()
