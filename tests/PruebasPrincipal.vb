@@ -149,7 +149,7 @@ Public Class PruebasPrincipal
     End Sub
 
     <Fact>
-    Public Sub VSBoton1_en_modo_interruptor_queda_pulsado_y_vuelve_al_siguiente_clic()
+    Public Sub VSBoton1_en_modo_interruptor_queda_pulsado_y_vuelve_al_siguiente_clic_y_alinea_su_texto()
         EnUI(Sub()
                  Dim f As New Form
                  Dim b As New VSBoton1 With {.ModoClick = VSBoton1.Modo.Interruptor}
@@ -164,6 +164,15 @@ Public Class PruebasPrincipal
                  Assert.Equal(VSBoton1.Estado.Click, m.EstadoActual)
                  Raton(m, "OnMouseUp")
                  Assert.Equal(VSBoton1.Estado.Normal, m.EstadoActual)
+                 Dim t As New VSBoton1 With {.Text = "III", .Size = New Size(120, 60), .TextAlign = ContentAlignment.MiddleLeft}
+                 f.Controls.Add(t)
+                 Using Bmp As New Bitmap(120, 60)
+                     t.DrawToBitmap(Bmp, New Rectangle(0, 0, 120, 60))
+                     Dim Letras = (From x In Enumerable.Range(8, 104) From y In Enumerable.Range(8, 44) Where Bmp.GetPixel(x, y).R > 128 Select New Point(x, y)).ToList()
+                     Assert.NotEmpty(Letras)
+                     Assert.True(Letras.Max(Function(q) q.X) < 40, "left")
+                     Assert.InRange(Letras.Average(Function(q) q.Y), 20, 40)
+                 End Using
              End Sub)
     End Sub
 End Class

@@ -61,10 +61,10 @@ Public Class VSBoton1
             Dim RutaAstacadaL As System.Drawing.Drawing2D.GraphicsPath = CuadradoRedondo(3, 0, 0, 6, Me.Height - 1)
             Dim RutaAstacadaR As System.Drawing.Drawing2D.GraphicsPath = CuadradoRedondo(3, Me.Width - 6, 0, 6, Me.Height - 1)
 
-            ' The gradient is laid over e.ClipRectangle. An empty clip rectangle makes the brush
-            ' constructor throw, which ends in the Catch below.
-            Dim Claro As New Drawing2D.LinearGradientBrush(e.ClipRectangle, _ColorClaro, ColorOscuro, Drawing2D.LinearGradientMode.Vertical)
-            Dim SelClaro As New Drawing2D.LinearGradientBrush(e.ClipRectangle, _SeleccionClaro, _SeleccionOscuro, Drawing2D.LinearGradientMode.Vertical)
+            ' The gradient is laid over the whole button, whatever part is repainted. An empty
+            ' button makes the brush constructor throw, which ends in the Catch below.
+            Dim Claro As New Drawing2D.LinearGradientBrush(Me.ClientRectangle, _ColorClaro, ColorOscuro, Drawing2D.LinearGradientMode.Vertical)
+            Dim SelClaro As New Drawing2D.LinearGradientBrush(Me.ClientRectangle, _SeleccionClaro, _SeleccionOscuro, Drawing2D.LinearGradientMode.Vertical)
 
             Select Case EstadoBoton
                 Case Estado.Normal
@@ -95,12 +95,13 @@ Public Class VSBoton1
 
 
             ' sf is a field reused on every paint, so each case sets both properties and nothing
-            ' is left over from an earlier alignment.
+            ' is left over from an earlier alignment. Alignment is the horizontal place and
+            ' LineAlignment the vertical one.
             Select Case Me.TextAlign
-                Case ContentAlignment.BottomCenter
+                Case ContentAlignment.MiddleRight
                     sf.Alignment = StringAlignment.Far
                     sf.LineAlignment = StringAlignment.Center
-                Case ContentAlignment.BottomLeft
+                Case ContentAlignment.TopRight
                     sf.Alignment = StringAlignment.Far
                     sf.LineAlignment = StringAlignment.Near
                 Case ContentAlignment.BottomRight
@@ -109,19 +110,19 @@ Public Class VSBoton1
                 Case ContentAlignment.MiddleCenter
                     sf.Alignment = StringAlignment.Center
                     sf.LineAlignment = StringAlignment.Center
-                Case ContentAlignment.MiddleLeft
+                Case ContentAlignment.TopCenter
                     sf.Alignment = StringAlignment.Center
                     sf.LineAlignment = StringAlignment.Near
-                Case ContentAlignment.MiddleRight
+                Case ContentAlignment.BottomCenter
                     sf.Alignment = StringAlignment.Center
                     sf.LineAlignment = StringAlignment.Far
-                Case ContentAlignment.TopCenter
+                Case ContentAlignment.MiddleLeft
                     sf.Alignment = StringAlignment.Near
                     sf.LineAlignment = StringAlignment.Center
                 Case ContentAlignment.TopLeft
                     sf.Alignment = StringAlignment.Near
                     sf.LineAlignment = StringAlignment.Near
-                Case ContentAlignment.TopRight
+                Case ContentAlignment.BottomLeft
                     sf.Alignment = StringAlignment.Near
                     sf.LineAlignment = StringAlignment.Far
             End Select
@@ -131,17 +132,17 @@ Public Class VSBoton1
 
                 Case Estado.Normal
 
-                    e.Graphics.DrawString(Me.Text, Me.Font, New SolidBrush(Me.ForeColor), e.ClipRectangle, sf)
+                    e.Graphics.DrawString(Me.Text, Me.Font, New SolidBrush(Me.ForeColor), Me.ClientRectangle, sf)
 
                 Case Estado.Sobre
 
-                    e.Graphics.DrawString(Me.Text, Me.Font, New SolidBrush(Me.ForeColor), e.ClipRectangle, sf)
+                    e.Graphics.DrawString(Me.Text, Me.Font, New SolidBrush(Me.ForeColor), Me.ClientRectangle, sf)
 
                 Case Estado.Click
 
                     ' The pressed look uses ForeColor2 instead of ForeColor, which the constructor
                     ' sets to white.
-                    e.Graphics.DrawString(Me.Text, Me.Font, New SolidBrush(_ForeColor2), e.ClipRectangle, sf)
+                    e.Graphics.DrawString(Me.Text, Me.Font, New SolidBrush(_ForeColor2), Me.ClientRectangle, sf)
 
             End Select
         Catch ex As Exception

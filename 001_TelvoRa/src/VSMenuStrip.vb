@@ -15,6 +15,7 @@ Public Class VSMenuStrip
         End Get
         Set(ByVal value As Color)
             _ColorClaro = value
+            Me.Invalidate()
         End Set
     End Property
 
@@ -24,18 +25,20 @@ Public Class VSMenuStrip
         End Get
         Set(ByVal value As Color)
             _ColorOscuro = value
+            Me.Invalidate()
         End Set
     End Property
 
     ''' <summary>
-    ''' Fills the whole control with a fixed opaque colour, the same as the ColorClaro default. An
-    ''' error is shown in a modal box and is not rethrown.
+    ''' Fills the whole control with a vertical gradient from ColorClaro to ColorOscuro. An error
+    ''' is shown in a modal box and is not rethrown.
     ''' </summary>
     Private Sub VSMenuStrip_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
             Dim R As New Rectangle(0, 0, Me.Width, Me.Height)
-            Dim SB As New SolidBrush(Color.FromArgb(195, 218, 249))
-            e.Graphics.FillRectangle(SB, R)
+            Using SB As New Drawing2D.LinearGradientBrush(R, _ColorClaro, _ColorOscuro, Drawing2D.LinearGradientMode.Vertical)
+                e.Graphics.FillRectangle(SB, R)
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Excepción")
         End Try

@@ -23,10 +23,12 @@ Public Class VSTextBox
     Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
         ' For a height of 20, the lines fall at y=19 and y=17. The end ticks rise to y=12 and
         ' reach 8 px inward.
-        e.Graphics.DrawLine(New Pen(_UnderLineColor), New Point(0, Me.Height - 1), New Point(Me.Width - 1, Me.Height - 1))
-        e.Graphics.DrawLine(New Pen(_UnderLineHoverColor), New Point(0, Me.Height - 3), New Point(Me.Width - 1, Me.Height - 3))
-        e.Graphics.DrawLine(New Pen(_UnderLineHoverColor), New Point(0, Me.Height - 8), New Point(8, Me.Height - 3))
-        e.Graphics.DrawLine(New Pen(_UnderLineHoverColor), New Point(Me.Width - 1, Me.Height - 8), New Point(Me.Width - 8, Me.Height - 3))
+        Using Linea As New Pen(_UnderLineColor), Hover As New Pen(_UnderLineHoverColor)
+            e.Graphics.DrawLine(Linea, New Point(0, Me.Height - 1), New Point(Me.Width - 1, Me.Height - 1))
+            e.Graphics.DrawLine(Hover, New Point(0, Me.Height - 3), New Point(Me.Width - 1, Me.Height - 3))
+            e.Graphics.DrawLine(Hover, New Point(0, Me.Height - 8), New Point(8, Me.Height - 3))
+            e.Graphics.DrawLine(Hover, New Point(Me.Width - 1, Me.Height - 8), New Point(Me.Width - 8, Me.Height - 3))
+        End Using
 
     End Sub
 
