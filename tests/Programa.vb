@@ -7,8 +7,10 @@ Friend Class Programa
 
     Private Proceso As Process
 
-    Public Sub New()
+    ''' <summary>Casa, when given, is the user's home folder for this start.</summary>
+    Public Sub New(Optional ByVal Casa As String = Nothing)
         Dim Inicio As New ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ContadorDePulsosIndustria.exe") & """") With {.UseShellExecute = False, .WorkingDirectory = IO.Path.GetTempPath()}
+        If Casa IsNot Nothing Then Inicio.EnvironmentVariables("HOME") = Casa
         Proceso = Process.Start(Inicio)
         Esperar("Acceso del Usuario")
     End Sub

@@ -22,7 +22,9 @@ Public Class PruebasDispositivo
                  Assert.Equal(2.0, Fila(p)("Multiplicador"))
                  d.valor_actual.Text = "10"
                  Assert.Equal(5L, Valor(d, "contador"))
-                 Assert.Equal("10", Fila(p)("ValorActual"))
+                 Assert.Equal("5", Fila(p)("ValorActual")) ' the raw count, as the load reads it
+                 d.valor_acumulado.Text = "10"
+                 Assert.Equal("5", Fila(p)("ValorAcumulado"))
                  d.valor_acumulado.Text = "abc"
                  Assert.Equal("0", d.valor_acumulado.Text)
                  Assert.Equal(0L, Valor(d, "acumulador"))
@@ -99,10 +101,13 @@ Public Class PruebasDispositivo
                      Dim Item = d.ListView1.Items.Add(CStr(d.ListView1.Items.Count + 1))
                      Item.SubItems.Add(t(0)) : Item.SubItems.Add(t(1))
                  Next
-                 d.ListView1.Items(1).SubItems(2).Text = "06:00:00 a. m." ' across midnight: today's bounds never hold it
+                 ' across midnight: from a minute ago round to two minutes ago
+                 d.ListView1.Items(1).SubItems(1).Text = Format(Now.AddMinutes(-1), "hh:mm:ss tt")
+                 d.ListView1.Items(1).SubItems(2).Text = Format(Now.AddMinutes(-2), "hh:mm:ss tt")
                  Llamar(d, "Encontrar_Turno2")
-                 Assert.Equal(3, Valor(d, "turno_actual"))
-                 Assert.Equal({Color.White, Color.White, Color.Orange}, d.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.BackColor))
+                 Assert.Equal(2, Valor(d, "turno_actual"))
+                 Assert.True(Valor(d, "turno_inicia") <= Now AndAlso Now < Valor(d, "turno_termina"))
+                 Assert.Equal({Color.White, Color.Orange, Color.White}, d.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.BackColor))
              End Sub)
     End Sub
 
@@ -112,7 +117,12 @@ Public Class PruebasDispositivo
                  Dim p = AbrirPrincipal()
                  Dim d = Nuevo(p, NombreUnico("Cierre"))
                  Dim Item = d.ListView1.Items.Add("1")
-                 Item.SubItems.Add(Format(Now.AddHours(12), "hh:mm:ss tt")) : Item.SubItems.Add(Format(Now.AddHours(12).AddMinutes(1), "hh:mm:ss tt"))
+                 Item.SubItems.Add(Format(Now.AddMinutes(-3), "hh:mm:ss tt")) : Item.SubItems.Add(Format(Now.AddMinutes(-2), "hh:mm:ss tt"))
+                 Pulsar(d.bt_grabar) ' the shift ended: while recording, the worker looks for the next one on the UI thread
+                 Pausa(0.3)
+                 Pulsar(d.bt_grabar)
+                 Assert.Equal("Grabar", d.bt_grabar.Text)
+                 Item.SubItems(1).Text = Format(Now.AddHours(12), "hh:mm:ss tt") : Item.SubItems(2).Text = Format(Now.AddHours(12).AddMinutes(1), "hh:mm:ss tt")
                  d.valor_actual.Text = "4"
                  Dim Registros = CType(Valor(d, "DSR"), DataSet).Tables("registro")
                  Llamar(d, "encontrar_turno", d.ListView1)
@@ -126,9 +136,10 @@ Public Class PruebasDispositivo
                  Assert.Equal(0L, Valor(d, "contador"))
                  Assert.Equal(1, Valor(d, "turno_actual"))
                  Assert.Equal(Color.Orange, Item.BackColor)
-                 Item.SubItems(1).Text = "11:00:00 p. m." : Item.SubItems(2).Text = "06:00:00 a. m."
-                 Llamar(d, "encontrar_turno", d.ListView1)
-                 Assert.Equal(1, Registros.Rows.Count)
+                 Item.SubItems(1).Text = Format(Now.AddMinutes(-1), "hh:mm:ss tt") : Item.SubItems(2).Text = Format(Now.AddMinutes(-2), "hh:mm:ss tt")
+                 Llamar(d, "encontrar_turno", d.ListView1) ' a shift across midnight that holds the time
+                 Assert.Equal(2, Registros.Rows.Count)
+                 Assert.True(Valor(d, "turno_inicia") <= Now AndAlso Now <= Valor(d, "turno_termina"))
              End Sub)
     End Sub
 
@@ -204,11 +215,14 @@ Public Class PruebasDispositivo
                  Assert.Equal(Format(Today, "dd-MMM-yyyy") & " 1", Llamar(d, "Reemplazar_Datos", "[fecha] [turno]"))
                  Assert.Equal("0 0", Llamar(d, "Reemplazar_Datos", "[tiempo_perdido] [tiempo_perdido_turno:m]"))
                  Dim Registros = CType(Valor(d, "DSR"), DataSet).Tables("registro")
-                 For Each t In {60, 90}
-                     Dim r = Registros.NewRow() : r("hora") = Now : r("turno") = 1 : r("tiempo_perdido") = t
-                     Registros.Rows.Add(r)
-                 Next
-                 Assert.Equal("150 2.5", Llamar(d, "Reemplazar_Datos", "[tiempo_perdido] [tiempo_perdido_turno:m]"))
+                 Dim Perdido = Sub(t As Integer, Turno As Integer)
+                                   Dim r = Registros.NewRow() : r("hora") = Now : r("turno") = Turno : r("tiempo_perdido") = t
+                                   Registros.Rows.Add(r)
+                               End Sub
+                 Perdido(60, 2) ' another shift's; the current one has no rows yet
+                 Assert.Equal("60 0", Llamar(d, "Reemplazar_Datos", "[tiempo_perdido] [TIEMPO_PERDIDO_TURNO:M]"))
+                 Perdido(90, 1)
+                 Assert.Equal("150 1.5", Llamar(d, "Reemplazar_Datos", "[tiempo_perdido] [tiempo_perdido_turno:m]"))
              End Sub)
     End Sub
 

@@ -46,8 +46,11 @@ Public Class PruebasLicencia
     End Sub
 
     <Fact>
-    Public Sub Salir_en_el_acceso_termina_el_programa()
-        Using p As New Programa
+    Public Sub En_el_primer_arranque_escribe_su_registro_y_Salir_en_el_acceso_termina_el_programa()
+        Dim Casa = IO.Path.Combine(IO.Path.GetTempPath(), NombreUnico("casa").Replace(" ", "_"))
+        IO.Directory.CreateDirectory(Casa) ' with no Tormetor/Contador in it yet
+        Using p As New Programa(Casa)
+            Assert.True(IO.File.Exists(Casa & "/Tormetor/Contador/vscom.bin"))
             p.Clic("Salir")
             Assert.True(p.Termino())
         End Using

@@ -105,6 +105,7 @@ Public Class PruebasPuertos
                          d.ListView2.SelectedItems.Clear()
                      Next
                      d.valor_actual.Text = "5"
+                     Control.CheckForIllegalCrossThreadCalls = True ' as under a debugger: the worker leaves the controls to the UI thread
                      Try
                          Pulsar(d.bt_enviar)
                          Assert.Equal("Enviando...", d.bt_enviar.Text)
@@ -113,6 +114,7 @@ Public Class PruebasPuertos
                          Assert.True(Esperar(Function() d.StatusStrip1.Items(1).Text.StartsWith("Letrero: "), 3))
                      Finally
                          Parar(d)
+                         Control.CheckForIllegalCrossThreadCalls = False
                      End Try
                      Assert.True(p.MainMenuStrip.Enabled)
                      Pausa(0.5)
@@ -137,8 +139,11 @@ Public Class PruebasPuertos
                      Try
                          Assert.Equal("Enviando...", d.bt_enviar.Text)
                          Assert.True(Esperar(Function() Puerto.Mensajes(Log).Contains("Mensaje: efecto=1 tiempo=1 letra=1 texto=Hola"), 10))
+                         d.Close() ' while sending: the window waits for the worker, which must not wait for it
+                         Assert.True(d.IsDisposed)
+                         Pausa(1)
                      Finally
-                         Parar(d)
+                         If Not d.IsDisposed Then Parar(d)
                      End Try
                  End Sub)
         End Using

@@ -6,10 +6,9 @@ Module OperacionesDeRegistro
     Function CrearRegistro(ByVal StCadena As String, ByVal StRegistro As String, ByVal ObValor As Object) As Boolean
         Try
             Dim keyVelsoft As Microsoft.Win32.RegistryKey
-            ' OpenSubKey returns Nothing when the key is missing, so the next call throws; the
-            ' message is then shown and False returned.
-            keyVelsoft = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(StCadena, True)
-            keyVelsoft.CreateSubKey(StCadena)
+            ' CreateSubKey creates the key, or opens it writable when it is already there.
+            keyVelsoft = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(StCadena)
+            keyVelsoft.SetValue(StRegistro, ObValor)
             keyVelsoft.Close()
             Return True
         Catch ex As Exception

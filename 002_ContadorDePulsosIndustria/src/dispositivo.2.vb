@@ -47,7 +47,11 @@ Partial Public Class dispositivo
             continuar3 = False
             If Not thr3 Is Nothing Then
                 If thr3.IsAlive Then
-                    thr3.Join()
+                    ' The sending worker ends with calls to this thread, so they are served while
+                    ' it is waited for.
+                    Do While thr3.IsAlive
+                        Application.DoEvents()
+                    Loop
                 End If
             End If
             continuar2 = False
@@ -186,6 +190,7 @@ Partial Public Class dispositivo
 
             DSR = New DataSet
             DSR.ReadXmlSchema(sInfoStream)
+            sInfoStream.Close()
 
             If Not IO.File.Exists(StDirectorio & StRegistro) Then
                 ' A new file is written from the schema with no rows, so later reads find the
@@ -239,6 +244,11 @@ Partial Public Class dispositivo
 
             Catch ex As TimeoutException
 
+            Catch ex As Exception
+                ' A port that fails, for example when the cable is unplugged, ends the reading;
+                ' Desconectar then closes it.
+                continuar = False
+                MsgBox(ex.Message, MsgBoxStyle.Critical, "Excepción")
             End Try
         End While
         StatusStrip1.Items(0).Text = "Dispositivo:Desconectado"
@@ -367,8 +377,8 @@ Partial Public Class dispositivo
                 ' 12. CInt rounds, so 31 gives 12.4, stored as 12.
                 contador = CInt(CInt(valor_actual.Text) / CDbl(valor_multiplicador.Text))
 
-                ' The scaled text is saved, not the raw count.
-                GuardarDatoEnDS(IdDispositivo, "ValorActual", CInt(valor_actual.Text), "dispositivos")
+                ' The raw count is saved, as Timer2_Tick saves it and the load reads it.
+                GuardarDatoEnDS(IdDispositivo, "ValorActual", contador, "dispositivos")
             End If
         Catch ex As Exception
             MsgBox(ex.Message & ex.StackTrace, MsgBoxStyle.Critical, "Excepción")
@@ -386,7 +396,7 @@ Partial Public Class dispositivo
                 End If
                 acumulador = CInt(CInt(valor_acumulado.Text) / CDbl(valor_multiplicador.Text))
 
-                GuardarDatoEnDS(IdDispositivo, "ValorAcumulado", CInt(valor_acumulado.Text), "dispositivos")
+                GuardarDatoEnDS(IdDispositivo, "ValorAcumulado", acumulador, "dispositivos")
             End If
 
         Catch ex As Exception

@@ -186,6 +186,7 @@ Partial Public Class dispositivo
 
 
         Catch ex As Exception
+            continuar2 = False
             If Not thr2 Is Nothing Then
                 If thr2.IsAlive Then
                     thr2.Join()
@@ -203,13 +204,16 @@ Partial Public Class dispositivo
     End Sub
     ''' <summary>
     ''' Polls on a worker thread. encontrar_turno changes ListView items, so it is marshalled to the
-    ''' UI thread with Invoke.
+    ''' UI thread with BeginInvoke, and waited for only while recording goes on: the UI thread that
+    ''' stops recording waits in Join for this thread.
     ''' </summary>
     Private Sub Turnos()
 
         Do While continuar2
             If Now > turno_termina Then
-                Me.Invoke(New delegado_encontrar_turno(AddressOf encontrar_turno), ListView1)
+                Dim Llamada As IAsyncResult = Me.BeginInvoke(New delegado_encontrar_turno(AddressOf encontrar_turno), ListView1)
+                Do While continuar2 And Not Llamada.IsCompleted
+                Loop
             End If
         Loop
     End Sub
@@ -217,28 +221,33 @@ Partial Public Class dispositivo
     Private Sub encontrar_turno(ByVal lv As ListView)
         For x As Integer = 0 To lv.Items.Count - 1
             ' Each bound is today's date joined to the item's time text and parsed with CDate.
-            ' Both ends are inclusive here. The first matching shift in list order is taken.
-            If Now >= CDate(Today.Day & "-" & MonthName(Today.Month, True) & "-" & Today.Year & " " & lv.Items(x).SubItems(1).Text) And Now <= CDate(Today.Day & "-" & MonthName(Today.Month, True) & "-" & Today.Year & " " & lv.Items(x).SubItems(2).Text) Then
+            ' Both ends are inclusive here. The first matching shift in list order is taken; a
+            ' shift that crosses midnight holds the times from its start on and up to its end.
+            Dim Inicia As DateTime = CDate(Today.Day & "-" & MonthName(Today.Month, True) & "-" & Today.Year & " " & lv.Items(x).SubItems(1).Text)
+            Dim Termina As DateTime = CDate(Today.Day & "-" & MonthName(Today.Month, True) & "-" & Today.Year & " " & lv.Items(x).SubItems(2).Text)
+            If Now >= Inicia And Now <= Termina Or Inicia > Termina And (Now >= Inicia Or Now <= Termina) Then
                 ' This row closes the shift that just ended. It is written before turno_actual and
-                ' contador change, and it holds the raw count without multiplicador.
+                ' contador change, and it holds the values scaled by multiplicador, as Timer2_Tick
+                ' writes them.
                 Dim dr_registro As DataRow = DSR.Tables("registro").NewRow
                 With dr_registro
                     .Item("hora") = Now()
                     .Item("turno") = turno_actual
-                    .Item("valor_turno") = contador
-                    .Item("valor_acumulado") = acumulador
+                    .Item("valor_turno") = contador * multiplicador
+                    .Item("valor_acumulado") = acumulador * multiplicador
                 End With
                 DSR.Tables("registro").Rows.Add(dr_registro)
                 DSR.WriteXml(StDirectorio & StRegistro)
 
-                turno_inicia = CDate(Today.Day & "-" & MonthName(Today.Month, True) & "-" & Today.Year & " " & lv.Items(x).SubItems(1).Text)
+                turno_inicia = Inicia
 
-                turno_termina = CDate(Today.Day & "-" & MonthName(Today.Month, True) & "-" & Today.Year & " " & lv.Items(x).SubItems(2).Text)
+                turno_termina = Termina
 
                 ' A start later than the end means the shift crosses midnight. For 10:00 p.m. to
-                ' 06:00 a.m., the end moves to tomorrow's 06:00 a.m.
+                ' 06:00 a.m., the end moves to tomorrow's 06:00 a.m. before midnight, and the start
+                ' to yesterday's 10:00 p.m. after it.
                 If turno_inicia > turno_termina Then
-                    turno_termina = turno_termina.AddDays(1)
+                    If Now > turno_termina Then turno_termina = turno_termina.AddDays(1) Else turno_inicia = turno_inicia.AddDays(-1)
                 End If
 
                 ' Only the new item is coloured here. Encontrar_Turno2 is the step that resets the
@@ -274,6 +283,11 @@ Partial Public Class dispositivo
                     turno_inicia = CDate(Today.Day & "/" & MonthName(Today.Month, True) & "/" & Today.Year & " " & ListView1.Items(x).SubItems(1).Text)
 
                     turno_termina = CDate(Today.Day & "/" & MonthName(Today.Month, True) & "/" & Today.Year & " " & ListView1.Items(x).SubItems(2).Text)
+                    ' A shift that crosses midnight ends tomorrow when the time is past today's end,
+                    ' and else began yesterday.
+                    If turno_inicia > turno_termina Then
+                        If Actual >= turno_termina Then turno_termina = turno_termina.AddDays(1) Else turno_inicia = turno_inicia.AddDays(-1)
+                    End If
                     StatusStrip1.Text = Actual & " >= " & turno_inicia & " y " & Actual & " <" & turno_termina
                     ' The start is inclusive and the end exclusive.
                     If Actual.Ticks >= turno_inicia.Ticks And Actual.Ticks < turno_termina.Ticks Then
@@ -303,10 +317,9 @@ Partial Public Class dispositivo
             If Now.Ticks >= turno_termina.Ticks Then
                 StatusStrip1.Items(1).Text = "Para"
                 Encontrar_Turno2()
-                ' DateAndTime.Timer counts seconds since midnight. This loop holds the UI thread
-                ' for about one second.
-                Dim temp As Double = DateAndTime.Timer
-                Do While DateAndTime.Timer <= temp + 1
+                ' This loop holds the UI thread for about one second, across midnight too.
+                Dim temp As DateTime = Now
+                Do While Now <= temp.AddSeconds(1)
                 Loop
                 StatusStrip1.Items(1).Text = "Empieza"
             End If

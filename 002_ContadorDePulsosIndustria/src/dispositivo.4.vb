@@ -118,7 +118,8 @@ Partial Public Class dispositivo
                     SerialPort2.Write(Data1, 0, Data1.Length) ' se envia nuevamente el comando
                     comparador2 = 0
                 End If
-                StatusStrip1.Items(1).Text = "Letrero: " + texto_actual
+                ' The status is written on the UI thread, without waiting for it.
+                StatusStrip1.BeginInvoke(New delegado_escribir_estado(AddressOf escribir_estado), StatusStrip1, 1, "Letrero: " + texto_actual)
             Catch ex As TimeoutException
 
             Catch ex As IOException
@@ -238,17 +239,20 @@ Partial Public Class dispositivo
                 StTexto = Replace(StTexto, "[TIEMPO_PERDIDO:H]", Math.Round(DSR.Tables("registro").Compute("SUM(tiempo_perdido)", "") / 3600, 2))
 
 
-                ' The same sum, limited to rows of the current shift through the "turno=N" filter.
-                StTexto = Replace(StTexto, "[tiempo_perdido_turno]", DSR.Tables("registro").Compute("SUM(tiempo_perdido)", "turno=" + turno_actual.ToString))
-                StTexto = Replace(StTexto, "[TIEMPO_PERDIDO_TURNO]", DSR.Tables("registro").Compute("SUM(tiempo_perdido)", "turno=" + turno_actual.ToString))
-                StTexto = Replace(StTexto, "[tiempo_perdido_turno:s]", DSR.Tables("registro").Compute("SUM(tiempo_perdido)", "turno=" + turno_actual.ToString))
-                StTexto = Replace(StTexto, "[TIEMPO_PERDIDO_turno:S]", DSR.Tables("registro").Compute("SUM(tiempo_perdido)", "turno=" + turno_actual.ToString))
+                ' The same sum, limited to rows of the current shift through the "turno=N" filter;
+                ' a shift with no rows yet gives 0.
+                Dim SumaTurno As Object = DSR.Tables("registro").Compute("SUM(tiempo_perdido)", "turno=" + turno_actual.ToString)
+                If SumaTurno Is DBNull.Value Then SumaTurno = 0
+                StTexto = Replace(StTexto, "[tiempo_perdido_turno]", SumaTurno)
+                StTexto = Replace(StTexto, "[TIEMPO_PERDIDO_TURNO]", SumaTurno)
+                StTexto = Replace(StTexto, "[tiempo_perdido_turno:s]", SumaTurno)
+                StTexto = Replace(StTexto, "[TIEMPO_PERDIDO_TURNO:S]", SumaTurno)
 
-                StTexto = Replace(StTexto, "[tiempo_perdido_turno:m]", Math.Round(DSR.Tables("registro").Compute("SUM(tiempo_perdido)", "turno=" + turno_actual.ToString) / 60, 2))
-                StTexto = Replace(StTexto, "[TIEMPO_PERDIDO_TURNO:M]", Math.Round(DSR.Tables("registro").Compute("SUM(tiempo_perdido)", "turno=" + turno_actual.ToString) / 60, 2))
+                StTexto = Replace(StTexto, "[tiempo_perdido_turno:m]", Math.Round(SumaTurno / 60, 2))
+                StTexto = Replace(StTexto, "[TIEMPO_PERDIDO_TURNO:M]", Math.Round(SumaTurno / 60, 2))
 
-                StTexto = Replace(StTexto, "[tiempo_perdido_turno:h]", Math.Round(DSR.Tables("registro").Compute("SUM(tiempo_perdido)", "turno=" + turno_actual.ToString) / 3600, 2))
-                StTexto = Replace(StTexto, "[TIEMPO_PERDIDO_TURNO:H]", Math.Round(DSR.Tables("registro").Compute("SUM(tiempo_perdido)", "turno=" + turno_actual.ToString) / 3600, 2))
+                StTexto = Replace(StTexto, "[tiempo_perdido_turno:h]", Math.Round(SumaTurno / 3600, 2))
+                StTexto = Replace(StTexto, "[TIEMPO_PERDIDO_TURNO:H]", Math.Round(SumaTurno / 3600, 2))
             Else
 
                 StTexto = Replace(StTexto, "[tiempo_perdido]", "0")
@@ -265,7 +269,7 @@ Partial Public Class dispositivo
                 StTexto = Replace(StTexto, "[tiempo_perdido_turno]", "0")
                 StTexto = Replace(StTexto, "[TIEMPO_PERDIDO_TURNO]", "0")
                 StTexto = Replace(StTexto, "[tiempo_perdido_turno:s]", "0")
-                StTexto = Replace(StTexto, "[TIEMPO_PERDIDO_turno:S]", "0")
+                StTexto = Replace(StTexto, "[TIEMPO_PERDIDO_TURNO:S]", "0")
 
                 StTexto = Replace(StTexto, "[tiempo_perdido_turno:m]", "0")
                 StTexto = Replace(StTexto, "[TIEMPO_PERDIDO_TURNO:M]", "0")

@@ -117,10 +117,10 @@ Partial Public Class dispositivo
                 MsgBox(StTiempo & " no es un valor numérico válido!!", MsgBoxStyle.Information, "Información")
                 Exit Sub
             End If
-            ' CInt rounds a decimal entry, so 2.6 is stored as 3. A number outside the Integer
-            ' range throws into the catch.
+            ' CInt rounds a decimal entry, so 2.6 is stored and shown as 3. A number outside the
+            ' Integer range throws into the catch.
             GuardarDatoEnDS(ListView2.SelectedItems(0).Tag, "tiempo", CInt(StTiempo), "mensajes")
-            ListView2.SelectedItems(0).SubItems(1).Text = StTiempo
+            ListView2.SelectedItems(0).SubItems(1).Text = CInt(StTiempo)
         Catch ex As Exception
             MsgBox(ex.Message & ex.StackTrace, MsgBoxStyle.Critical, "Excepción")
         End Try
@@ -134,7 +134,7 @@ Partial Public Class dispositivo
                 Exit Sub
             End If
             GuardarDatoEnDS(ListView2.SelectedItems(0).Tag, "repeticiones", CInt(StRepeticiones), "mensajes")
-            ListView2.SelectedItems(0).SubItems(2).Text = StRepeticiones
+            ListView2.SelectedItems(0).SubItems(2).Text = CInt(StRepeticiones)
         Catch ex As Exception
             MsgBox(ex.Message & ex.StackTrace, MsgBoxStyle.Critical, "Excepción")
         End Try
@@ -379,6 +379,7 @@ Partial Public Class dispositivo
                 ' declared types. Without it, ReadXml would infer every column as text and the
                 ' DateTime X axis would have no dates.
                 DSH.ReadXmlSchema(Input)
+                Input.Close()
                 DSH.ReadXml(Dv.FileName)
                 ' The grid shows its five designer columns; the table's tiempo_perdido gets none.
                 DataGridView2.AutoGenerateColumns = False

@@ -78,6 +78,10 @@ Partial Public Class dispositivo
                     End If
                 End If
             End If
+            br.Dispose()
+            sf.Dispose()
+            SFCenter.Dispose()
+            SFRight.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message & ex.StackTrace, MsgBoxStyle.Critical, "Excepción")
         End Try

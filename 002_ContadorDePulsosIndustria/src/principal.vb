@@ -32,6 +32,8 @@ Public Class principal
 
             Dim archivocom As String
             archivocom = System.Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\Tormetor\Contador\vscom.bin"
+            ' The folder is made on the first start, so the record below can be written there.
+            IO.Directory.CreateDirectory(System.Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\Tormetor\Contador")
             If IO.File.Exists(archivocom) Then
                 ''Abre Archivo
                 Dim Flujo As IO.Stream = IO.File.OpenRead(archivocom)
@@ -53,6 +55,7 @@ Public Class principal
             ensamblado = System.Reflection.Assembly.GetExecutingAssembly
             FlujoSchema = ensamblado.GetManifestResourceStream(ensamblado.GetName().Name & ".consola_de_dispositivos.xsd")
             DS.ReadXmlSchema(FlujoSchema)
+            FlujoSchema.Close()
             'end identificar_funcion
 
             Dim commands As String() = Environment.GetCommandLineArgs
