@@ -94,6 +94,7 @@ Public Class PruebasDispositivo
         EnUI(Sub()
                  Dim p = AbrirPrincipal()
                  Dim d = Nuevo(p, NombreUnico("Reglas"))
+                 Mostrar(d.Tab_Turnos)
                  Llamar(d, "Encontrar_Turno2")
                  Assert.Equal({1, Today, Today.AddSeconds(86399)}, {Valor(d, "turno_actual"), Valor(d, "turno_inicia"), Valor(d, "turno_termina")})
                  Dim Fuera = If(Now.Hour < 12, {"12:00:00 p. m.", "11:59:59 p. m."}, {"12:00:00 a. m.", "11:59:59 a. m."})
