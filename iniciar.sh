@@ -7,14 +7,14 @@ set -e
 source "$(dirname "$0")/stubs/entorno.sh"
 args=()
 for a in "$@"; do [ -e "$a" ] && a=$(realpath "$a"); args+=("$a"); done
-dotnet build "$raiz/002_ContadorDePulsosIndustria/src/ContadorDePulsosIndustria.vbproj" -nologo -v q
+dotnet build "$raiz/ContadorDePulsosIndustria/src/ContadorDePulsosIndustria.vbproj" -nologo -v q
 mkdir -p "$raiz/run" && cd "$raiz/run"
 trap 'kill $(jobs -p) 2>/dev/null' EXIT
 socat pty,raw,echo=0,link=COM1 pty,raw,echo=0,link=COM1.sensor &
 socat pty,raw,echo=0,link=COM2 pty,raw,echo=0,link=COM2.letrero &
 sleep 1
 python3 "$raiz/stubs/serial/letrero.py" &
-exe="$raiz/002_ContadorDePulsosIndustria/src/bin/Debug/net48/ContadorDePulsosIndustria.exe"
+exe="$raiz/ContadorDePulsosIndustria/src/bin/Debug/net48/ContadorDePulsosIndustria.exe"
 if [ -n "$DISPLAY" ]; then
     mono "$exe" "${args[@]}"
 else
