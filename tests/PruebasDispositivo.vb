@@ -1,4 +1,4 @@
-''' <summary>The device window's own jobs: fields, shifts, recording, chart, history and the message list.</summary>
+''' <summary>What the device window does: its fields, shifts, recording, chart, history and the message list.</summary>
 Public Class PruebasDispositivo
 
     Private Shared Function Fila(ByVal p As principal) As DataRow

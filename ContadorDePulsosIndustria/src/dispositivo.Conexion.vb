@@ -222,12 +222,12 @@ Partial Public Class dispositivo
 
                 Dim StResultado As String = "0"
 
-                Dim deci As Integer = 0
+                Dim suma As Integer = 0
                 For i = 0 To bytes.Length - 1
-                    deci = deci + bytes(i)
+                    suma = suma + bytes(i)
                 Next
                 'cuando hay un flanco positivo aumenta el contador de impulsos
-                If comparador = 0 And deci <> 0 Then
+                If comparador = 0 And suma <> 0 Then
                     contador = contador + 1
                     acumulador = acumulador + 1
                     ' This runs on the reader thread, so the text boxes are updated through
@@ -235,11 +235,11 @@ Partial Public Class dispositivo
                     ' shows 30.
                     valor_actual.BeginInvoke(New delegado_escribir_conteo(AddressOf escribir_conteo), valor_actual, (contador * multiplicador).ToString)
                     valor_acumulado.BeginInvoke(New delegado_escribir_conteo(AddressOf escribir_conteo), valor_acumulado, (acumulador * multiplicador).ToString)
-                    comparador = deci
+                    comparador = suma
                 Else
-                    comparador = deci
+                    comparador = suma
                 End If
-                StatusStrip1.Items(0).Text = "Dispositivo: " & deci
+                StatusStrip1.Items(0).Text = "Dispositivo: " & suma
 
 
             Catch ex As TimeoutException

@@ -117,7 +117,7 @@ Partial Class dispositivo
         Me.ScrollAbajoSalidaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ScrollArribaSalidaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ScrollAbajoEntradaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ScrollArriToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ScrollArribaEntradaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ScrollLetrasLleganToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ScrollLetrasSalenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ScrollFilasEntranToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -1015,7 +1015,7 @@ Partial Class dispositivo
         '
         'EfectosToolStripMenuItem
         '
-        Me.EfectosToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ScrollDerechaToolStripMenuItem, Me.ScrollIzquierdaToolStripMenuItem, Me.Parpadeo2HzToolStripMenuItem, Me.Parpadeo4HzToolStripMenuItem, Me.Parpadeo8HzToolStripMenuItem, Me.ScrollAbajoSalidaToolStripMenuItem, Me.ScrollArribaSalidaToolStripMenuItem, Me.ScrollAbajoEntradaToolStripMenuItem, Me.ScrollArriToolStripMenuItem, Me.ScrollLetrasLleganToolStripMenuItem, Me.ScrollLetrasSalenToolStripMenuItem, Me.ScrollFilasEntranToolStripMenuItem, Me.ScrollFilasSalenToolStripMenuItem, Me.ScrollColumnasEntranToolStripMenuItem, Me.ScrollColumnasSalenToolStripMenuItem, Me.ViruelaEntraToolStripMenuItem, Me.ViruelaSaleToolStripMenuItem, Me.MensajeFijoToolStripMenuItem})
+        Me.EfectosToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ScrollDerechaToolStripMenuItem, Me.ScrollIzquierdaToolStripMenuItem, Me.Parpadeo2HzToolStripMenuItem, Me.Parpadeo4HzToolStripMenuItem, Me.Parpadeo8HzToolStripMenuItem, Me.ScrollAbajoSalidaToolStripMenuItem, Me.ScrollArribaSalidaToolStripMenuItem, Me.ScrollAbajoEntradaToolStripMenuItem, Me.ScrollArribaEntradaToolStripMenuItem, Me.ScrollLetrasLleganToolStripMenuItem, Me.ScrollLetrasSalenToolStripMenuItem, Me.ScrollFilasEntranToolStripMenuItem, Me.ScrollFilasSalenToolStripMenuItem, Me.ScrollColumnasEntranToolStripMenuItem, Me.ScrollColumnasSalenToolStripMenuItem, Me.ViruelaEntraToolStripMenuItem, Me.ViruelaSaleToolStripMenuItem, Me.MensajeFijoToolStripMenuItem})
         Me.EfectosToolStripMenuItem.Image = My.Resources.Resources.efecto
         Me.EfectosToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Teal
         Me.EfectosToolStripMenuItem.Name = "EfectosToolStripMenuItem"
@@ -1086,13 +1086,13 @@ Partial Class dispositivo
         Me.ScrollAbajoEntradaToolStripMenuItem.Size = New System.Drawing.Size(181, 22)
         Me.ScrollAbajoEntradaToolStripMenuItem.Text = "Scroll Abajo Entrada"
         '
-        'ScrollArriToolStripMenuItem
+        'ScrollArribaEntradaToolStripMenuItem
         '
-        Me.ScrollArriToolStripMenuItem.Image = My.Resources.Resources.efecto_scroll_arriba_entrada
-        Me.ScrollArriToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Teal
-        Me.ScrollArriToolStripMenuItem.Name = "ScrollArriToolStripMenuItem"
-        Me.ScrollArriToolStripMenuItem.Size = New System.Drawing.Size(181, 22)
-        Me.ScrollArriToolStripMenuItem.Text = "Scroll Arriba Entrada"
+        Me.ScrollArribaEntradaToolStripMenuItem.Image = My.Resources.Resources.efecto_scroll_arriba_entrada
+        Me.ScrollArribaEntradaToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Teal
+        Me.ScrollArribaEntradaToolStripMenuItem.Name = "ScrollArribaEntradaToolStripMenuItem"
+        Me.ScrollArribaEntradaToolStripMenuItem.Size = New System.Drawing.Size(181, 22)
+        Me.ScrollArribaEntradaToolStripMenuItem.Text = "Scroll Arriba Entrada"
         '
         'ScrollLetrasLleganToolStripMenuItem
         '

@@ -2,7 +2,7 @@ Partial Class dispositivo
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents ScrollAbajoEntradaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ScrollArriToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ScrollArribaEntradaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ScrollLetrasLleganToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ScrollLetrasSalenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ScrollFilasEntranToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

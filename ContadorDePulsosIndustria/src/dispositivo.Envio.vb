@@ -1,7 +1,6 @@
 Imports System.IO.Ports
 Imports System.Threading
 Imports System.IO
-Imports WindowsApplication1
 
 Partial Public Class dispositivo
     Inherits System.Windows.Forms.Form

@@ -220,7 +220,7 @@ Partial Public Class dispositivo
         End Try
     End Sub
 
-    Private Sub ScrollArriToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles ScrollArriToolStripMenuItem.Click
+    Private Sub ScrollArribaEntradaToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles ScrollArribaEntradaToolStripMenuItem.Click
         Try
             GuardarDatoEnDS(ListView2.SelectedItems(0).Tag, "efecto", 9, "mensajes")
             ListView2.SelectedItems(0).ImageIndex = 7
@@ -361,26 +361,26 @@ Partial Public Class dispositivo
     Private Sub bt_cargar_Click(sender As Object, e As System.EventArgs) Handles bt_cargar.Click
 
         Try
-            Dim Dv As New OpenFileDialog
-            With Dv
+            Dim Dialogo As New OpenFileDialog
+            With Dialogo
                 .Filter = "Archivos XML ()*.xml|*.xml"
                 .InitialDirectory = StDirectorio
             End With
-            If Dv.ShowDialog = Windows.Forms.DialogResult.OK Then
+            If Dialogo.ShowDialog = Windows.Forms.DialogResult.OK Then
                 ' The previous history is released before a new file replaces it. DSH is Nothing
                 ' until the first load.
                 If DSH IsNot Nothing Then DSH.Dispose()
-                Dim SM As Reflection.Assembly = Reflection.Assembly.GetExecutingAssembly()
+                Dim Ensamblado As Reflection.Assembly = Reflection.Assembly.GetExecutingAssembly()
                 ' The resource name is built from the assembly name, so that name must match the
                 ' prefix the xsd is embedded under.
-                Dim Input As IO.Stream = SM.GetManifestResourceStream(SM.GetName().Name & ".registros_de_dispositivos.xsd")
+                Dim Input As IO.Stream = Ensamblado.GetManifestResourceStream(Ensamblado.GetName().Name & ".registros_de_dispositivos.xsd")
                 DSH = New DataSet
                 ' The schema is read before the data so that columns such as hora get their
                 ' declared types. Without it, ReadXml would infer every column as text and the
                 ' DateTime X axis would have no dates.
                 DSH.ReadXmlSchema(Input)
                 Input.Close()
-                DSH.ReadXml(Dv.FileName)
+                DSH.ReadXml(Dialogo.FileName)
                 ' The grid shows its five designer columns; the table's tiempo_perdido gets none.
                 DataGridView2.AutoGenerateColumns = False
                 DataGridView2.DataSource = DSH

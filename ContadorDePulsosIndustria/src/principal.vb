@@ -135,7 +135,7 @@ Public Class principal
                 Next
             End If
 
-            Dim row As DataRow()
+            Dim filas As DataRow()
             For i As Integer = 0 To DS.Tables("dispositivos").Rows.Count - 1
                 Dim frm As New dispositivo
 
@@ -169,30 +169,30 @@ Public Class principal
 
                 'Propiedades del listview de turnos
 
-                row = DS.Tables("turnos").Select("id_dispositivo =" & DS.Tables("dispositivos").Rows(i)("id_dispositivo"), "id_turno")
-                For k As Integer = 0 To row.Count - 1
-                    Dim ist As New ListViewItem
-                    With ist
-                        .Tag = row(k)("id_turno")
+                filas = DS.Tables("turnos").Select("id_dispositivo =" & DS.Tables("dispositivos").Rows(i)("id_dispositivo"), "id_turno")
+                For k As Integer = 0 To filas.Count - 1
+                    Dim Elemento As New ListViewItem
+                    With Elemento
+                        .Tag = filas(k)("id_turno")
                         .Text = k + 1
-                        .SubItems.Add(row(k)("HoraInicia"))
-                        .SubItems.Add(row(k)("HoraTermina"))
+                        .SubItems.Add(filas(k)("HoraInicia"))
+                        .SubItems.Add(filas(k)("HoraTermina"))
                     End With
-                    frm.ListView1.Items.Add(ist)
+                    frm.ListView1.Items.Add(Elemento)
                 Next
 
-                row = DS.Tables("mensajes").Select("id_dispositivo =" & DS.Tables("dispositivos").Rows(i)("id_dispositivo"), "id_mensaje")
-                For k As Integer = 0 To row.Count - 1
-                    Dim ist As New ListViewItem
-                    With ist
-                        .Tag = row(k)("id_mensaje")
-                        .Text = row(k)("texto")
-                        .SubItems.Add(row(k)("tiempo"))
-                        .SubItems.Add(row(k)("repeticiones"))
-                        .ImageIndex = New Integer() {0, 14, 1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 15, 16, 17}(row(k)("efecto") - 1)
+                filas = DS.Tables("mensajes").Select("id_dispositivo =" & DS.Tables("dispositivos").Rows(i)("id_dispositivo"), "id_mensaje")
+                For k As Integer = 0 To filas.Count - 1
+                    Dim Elemento As New ListViewItem
+                    With Elemento
+                        .Tag = filas(k)("id_mensaje")
+                        .Text = filas(k)("texto")
+                        .SubItems.Add(filas(k)("tiempo"))
+                        .SubItems.Add(filas(k)("repeticiones"))
+                        .ImageIndex = New Integer() {0, 14, 1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 15, 16, 17}(filas(k)("efecto") - 1)
                     End With
 
-                    frm.ListView2.Items.Add(ist)
+                    frm.ListView2.Items.Add(Elemento)
                 Next
 
                 frm.Show()
@@ -205,15 +205,15 @@ Public Class principal
     Private Sub AbrirToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AbrirToolStripMenuItem.Click
         
         Try
-            Dim frm As New OpenFileDialog
-            With frm
+            Dim Dialogo As New OpenFileDialog
+            With Dialogo
                 .Filter = "Archivos de consola de contadores (*.vscp)|*.vscp"
             End With
 
-            If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
-                Abrir_Archivo(frm.FileName)
+            If Dialogo.ShowDialog = Windows.Forms.DialogResult.OK Then
+                Abrir_Archivo(Dialogo.FileName)
             End If
-            frm.Dispose()
+            Dialogo.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message & ex.StackTrace, MsgBoxStyle.Critical, "Excepción")
         End Try
@@ -232,17 +232,17 @@ Public Class principal
 
     Private Sub GuardarToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GuardarToolStripMenuItem.Click
         Try
-            Dim Frm As New SaveFileDialog
-            With Frm
+            Dim Dialogo As New SaveFileDialog
+            With Dialogo
                 .Filter = "Archivos de consola de contadores (*.vscp)|*.vscp"
             End With
 
-            If Frm.ShowDialog = Windows.Forms.DialogResult.OK Then
-                DS.WriteXml(Frm.FileName, XmlWriteMode.WriteSchema)
-                StArchivo = Frm.FileName
+            If Dialogo.ShowDialog = Windows.Forms.DialogResult.OK Then
+                DS.WriteXml(Dialogo.FileName, XmlWriteMode.WriteSchema)
+                StArchivo = Dialogo.FileName
 
             End If
-            Frm.Dispose()
+            Dialogo.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message & ex.StackTrace, MsgBoxStyle.Critical, "Excepción")
         End Try
@@ -277,12 +277,12 @@ Public Class principal
     Private Sub Pintar_ToolStripMenuItem_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
 
         Try
-            Dim Br As Rectangle = New Rectangle(0, 0, sender.width, sender.height)
+            Dim RectItem As Rectangle = New Rectangle(0, 0, sender.width, sender.height)
             Dim Rect As Rectangle = New Rectangle(22, 0, sender.width - 22, sender.height)
             Dim Rect2 As Rectangle = New Rectangle(0, 0, 22, sender.height)
             Dim Rect3 As Rectangle = New Rectangle(1, 0, sender.width - 2, sender.height - 1)
             Dim Sf As New StringFormat()
-            Dim bit As Drawing2D.LinearGradientBrush = New Drawing2D.LinearGradientBrush(e.ClipRectangle, Color.Orange, Color.LightYellow, 270.0F)
+            Dim Degradado As Drawing2D.LinearGradientBrush = New Drawing2D.LinearGradientBrush(e.ClipRectangle, Color.Orange, Color.LightYellow, 270.0F)
             Select Case CType(sender, ToolStripMenuItem).Alignment
                 Case ToolStripItemAlignment.Left
                     Sf.Alignment = StringAlignment.Near
@@ -302,7 +302,7 @@ Public Class principal
 
             If sender.image IsNot Nothing Then
                 If sender.selected = True Then
-                    e.Graphics.FillRectangle(bit, Br)
+                    e.Graphics.FillRectangle(Degradado, RectItem)
                     e.Graphics.DrawRectangle(Pens.DarkBlue, Rect3)
                 Else
                     e.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(158, 190, 245)), Rect2)
@@ -316,26 +316,26 @@ Public Class principal
                     e.Graphics.DrawString(sender.text, Font, New SolidBrush(Color.FromArgb(158, 190, 245)), Rect, Sf)
                 End If
                 If sender.HasDropDownItems = True Then
-                    e.Graphics.DrawString("►", New Font("Arial", 8.25, FontStyle.Bold, GraphicsUnit.Point), Brushes.DarkBlue, Br, sf3)
+                    e.Graphics.DrawString("►", New Font("Arial", 8.25, FontStyle.Bold, GraphicsUnit.Point), Brushes.DarkBlue, RectItem, sf3)
                 End If
             Else
                 If sender.selected = True Then
-                    e.Graphics.FillRectangle(bit, Br)
+                    e.Graphics.FillRectangle(Degradado, RectItem)
                     e.Graphics.DrawRectangle(Pens.DarkBlue, Rect3)
                 Else
-                    e.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(195, 218, 249)), Br)
+                    e.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(195, 218, 249)), RectItem)
                 End If
                 If Not CType(sender, ToolStripMenuItem).OwnerItem Is Nothing Then
                     If sender.enabled = True Then
-                        e.Graphics.DrawString(sender.text, Font, Brushes.Black, Br, Sf)
+                        e.Graphics.DrawString(sender.text, Font, Brushes.Black, RectItem, Sf)
                     Else
-                        e.Graphics.DrawString(sender.text, Font, New SolidBrush(Color.FromArgb(158, 190, 245)), Br, Sf)
+                        e.Graphics.DrawString(sender.text, Font, New SolidBrush(Color.FromArgb(158, 190, 245)), RectItem, Sf)
                     End If
                 Else
                     If sender.enabled = True Then
-                        e.Graphics.DrawString(sender.text, Font, Brushes.Black, Br, Sf2)
+                        e.Graphics.DrawString(sender.text, Font, Brushes.Black, RectItem, Sf2)
                     Else
-                        e.Graphics.DrawString(sender.text, Font, New SolidBrush(Color.FromArgb(158, 190, 245)), Br, Sf2)
+                        e.Graphics.DrawString(sender.text, Font, New SolidBrush(Color.FromArgb(158, 190, 245)), RectItem, Sf2)
                     End If
                 End If
             End If

@@ -56,10 +56,10 @@ Public Class VSBoton1
             Dim Ruta As System.Drawing.Drawing2D.GraphicsPath = CuadradoRedondo(3, 0, 0, Me.Width - 1, Me.Height - 1)
             ' Strips 6 px deep along the top, bottom, left and right edges, used for the bevel
             ' shading below.
-            Dim RutaAstacada As System.Drawing.Drawing2D.GraphicsPath = CuadradoRedondo(3, 0, 0, Me.Width - 1, 6)
-            Dim RutaAstacadaB As System.Drawing.Drawing2D.GraphicsPath = CuadradoRedondo(3, 0, Me.Height - 6, Me.Width - 1, 6)
-            Dim RutaAstacadaL As System.Drawing.Drawing2D.GraphicsPath = CuadradoRedondo(3, 0, 0, 6, Me.Height - 1)
-            Dim RutaAstacadaR As System.Drawing.Drawing2D.GraphicsPath = CuadradoRedondo(3, Me.Width - 6, 0, 6, Me.Height - 1)
+            Dim RutaFranja As System.Drawing.Drawing2D.GraphicsPath = CuadradoRedondo(3, 0, 0, Me.Width - 1, 6)
+            Dim RutaFranjaB As System.Drawing.Drawing2D.GraphicsPath = CuadradoRedondo(3, 0, Me.Height - 6, Me.Width - 1, 6)
+            Dim RutaFranjaL As System.Drawing.Drawing2D.GraphicsPath = CuadradoRedondo(3, 0, 0, 6, Me.Height - 1)
+            Dim RutaFranjaR As System.Drawing.Drawing2D.GraphicsPath = CuadradoRedondo(3, Me.Width - 6, 0, 6, Me.Height - 1)
 
             ' The gradient is laid over the whole button, whatever part is repainted. An empty
             ' button makes the brush constructor throw, which ends in the Catch below.
@@ -78,10 +78,10 @@ Public Class VSBoton1
             End Select
             ' Shading is drawn over every state: the left and top edges get lighter, the right and
             ' bottom edges get darker.
-            e.Graphics.FillRegion(New SolidBrush(Color.FromArgb(10, 255, 255, 255)), New Region(RutaAstacadaL))
-            e.Graphics.FillRegion(New SolidBrush(Color.FromArgb(10, 0, 0, 0)), New Region(RutaAstacadaR))
-            e.Graphics.FillRegion(New SolidBrush(Color.FromArgb(20, 255, 255, 255)), New Region(RutaAstacada))
-            e.Graphics.FillRegion(New SolidBrush(Color.FromArgb(20, 0, 0, 0)), New Region(RutaAstacadaB))
+            e.Graphics.FillRegion(New SolidBrush(Color.FromArgb(10, 255, 255, 255)), New Region(RutaFranjaL))
+            e.Graphics.FillRegion(New SolidBrush(Color.FromArgb(10, 0, 0, 0)), New Region(RutaFranjaR))
+            e.Graphics.FillRegion(New SolidBrush(Color.FromArgb(20, 255, 255, 255)), New Region(RutaFranja))
+            e.Graphics.FillRegion(New SolidBrush(Color.FromArgb(20, 0, 0, 0)), New Region(RutaFranjaB))
 
             ' The border is drawn after the shading so it stays on top.
             Select Case EstadoBoton
