@@ -112,9 +112,7 @@ Partial Public Class dispositivo
     ''' result is converted with ToString, so decimals follow the current culture.
     ''' </summary>
     Function Equate(ByVal str As String)
-        Dim ss = "({0})"
-        Dim full = String.Format(ss, str)
-        Return New DataTable().Compute(full, "").ToString
+        Return New DataTable().Compute(String.Format("({0})", str), "").ToString
     End Function
 
 #Region "Menú de botón derecho: Gráfico general"

@@ -36,13 +36,10 @@ Partial Public Class dispositivo
                 MsgBox(len_turno & " no es un formato de número válido!!", MsgBoxStyle.Critical, "Advertencia")
                 Exit Sub
             End If
-            Dim hora_temp As DateTime
-            hora_temp = CDate(hora_inicia)
-
             Dim hora_termina As String
             ' CInt rounds to whole hours, so start 06:00:00 a.m. with length 8 suggests 02:00:00
             ' p.m. The length is only a default and is not stored.
-            hora_termina = Format(hora_temp.AddHours(CInt(len_turno)), "hh:mm:ss tt")
+            hora_termina = Format(CDate(hora_inicia).AddHours(CInt(len_turno)), "hh:mm:ss tt")
             hora_termina = InputBox("Escriba la hora donde termina el turno", "Pregunta", hora_termina)
 
             If hora_termina = "" Then
@@ -126,9 +123,7 @@ Partial Public Class dispositivo
 
     Private Sub EliminarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EliminarToolStripMenuItem.Click
         Try
-            Dim msgresult As MsgBoxResult
-            msgresult = MsgBox("Está seguro de eliminar este turno?", MsgBoxStyle.YesNo, "Pregunta")
-            If msgresult = MsgBoxResult.Yes Then
+            If MsgBox("Está seguro de eliminar este turno?", MsgBoxStyle.YesNo, "Pregunta") = MsgBoxResult.Yes Then
                 Dim dt_turnos As DataTable = CType(Me.MdiParent, principal).DS.Tables("turnos")
                 Dim dr_turnos As DataRow = dt_turnos.Rows.Find(ListView1.SelectedItems(0).Tag)
                 ' Delete the row before removing the item, because the tag is read from the

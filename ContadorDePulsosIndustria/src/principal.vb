@@ -76,7 +76,7 @@ Public Class principal
   
     Private Sub NuevoToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NuevoToolStripMenuItem.Click
         Try
-            Dim str As String = InputBox("Escriba el nombre que desea darle al dispositivo", "Pregunta", "Contador N° " & CType(Me.MdiChildren.Length + 1, String))
+            Dim str As String = InputBox("Escriba el nombre que desea darle al dispositivo", "Pregunta", "Contador N° " & Me.MdiChildren.Length + 1)
             If str = "" Then
                 Exit Sub
             End If
